@@ -9,7 +9,7 @@ Public Class ProgressColumn
             Return MyBase.CellTemplate
         End Get
         Set(ByVal value As DataGridViewCell)
-            If value IsNot Nothing AndAlso Not value.[GetType]().IsAssignableFrom(GetType(ProgressCell)) Then
+            If value IsNot Nothing AndAlso Not value.GetType().IsAssignableFrom(GetType(ProgressCell)) Then
                 Throw New InvalidCastException("Must be a ProgressCell")
             End If
             ' Nothing skips the type check and is stored as is.
